@@ -43,6 +43,15 @@ namespace SmallTalker
         public aero()
         {
             InitializeComponent();
+            notifyIcon.Icon = System.Drawing.SystemIcons.Application;
+            notifyIcon.Text = "SmallTalker";
+            contmen.MenuItems.Add("Talk", showdtalk);
+            contmen.MenuItems.Add("Settings", settingshow);
+            contmen.MenuItems.Add("About", aboutclick);
+            contmen.MenuItems.Add("Exit", aero_Click);
+            notifyIcon.ContextMenu = contmen;
+            notifyIcon.DoubleClick += shower;
+            notifyIcon.Visible = true;
         }
 
         private void Window_Loaded(object sender, RoutedEventArgs e)

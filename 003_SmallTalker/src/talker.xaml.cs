@@ -137,7 +137,7 @@ namespace SmallTalker
             string mine = textBox1.Text;
             string[] sing = mine.Split(' ');
             StreamReader sad = new StreamReader("sadwords.txt");
-            StreamReader happy = new StreamReader("hapwords.txt");
+            StreamReader happy = new StreamReader("happywords.txt");
             string happys = happy.ReadToEnd();
             string sads = sad.ReadToEnd();
             happy.Close();
@@ -172,7 +172,7 @@ namespace SmallTalker
             string philos = textBox1.Text;
             string[] philo = philos.Split(' ');
             StreamReader neut = new StreamReader("neutralwords.txt");
-            StreamReader happy = new StreamReader("hapwords.txt");
+            StreamReader happy = new StreamReader("happywords.txt");
             StreamReader sad = new StreamReader("sadwords.txt");
             string happys = happy.ReadToEnd();
             string sads = sad.ReadToEnd();
@@ -395,6 +395,24 @@ namespace SmallTalker
                 this.loginqa();
             }
 
+            // Scores the sentence (learning it where a rival comes close) and shows it as the
+            // matching method marks it; a tie shows it as typed.
+            switch (this.analyzer())
+            {
+                case 0:
+                    textBlock1.Text = sadout();
+                    break;
+                case 1:
+                    textBlock1.Text = neutout();
+                    break;
+                case 2:
+                    textBlock1.Text = hapout();
+                    break;
+                default:
+                    textBlock1.Text = textBox1.Text;
+                    break;
+            }
+
             // Clearing the box means the checkers and adders, which read textBox1.Text, see empty
             // text after this point.
             textBox1.Text = "";
@@ -413,9 +431,8 @@ namespace SmallTalker
             {
                 // When a rival score reaches more than 60% of the winner, the input is learned
                 // into the winner's files. Example: sad 5 and happy 4 gives 0.8, so the sad files
-                // grow. A zero divisor gives infinity or NaN in double division rather than an
-                // exception.
-                if ((double)happychek / chekker > .6 || (double)happychek / neutralchek > .6)
+                // grow.
+                if ((double)happychek / chekker > .6 || (double)neutralchek / chekker > .6)
                 {
                     sadadder();
                 }
