@@ -35,13 +35,13 @@ Public Class Form1
 
     Private Sub Q1NB_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Q1NB.Click
         ' Every click counts again with no limit, so NOW followed by LATTER nets zero.
-        impulse_resist = impulse_resist + 1
+        impulse_resist = impulse_resist - 1
         MsgBox("Thank You, We Have Recorded That")
 
     End Sub
 
     Private Sub Q1B2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Q1B2.Click
-        impulse_resist = impulse_resist - 1
+        impulse_resist = impulse_resist + 1
         MsgBox("Thank You, We Have Recorded That")
 
     End Sub

@@ -50,8 +50,9 @@ Public Class QuestionnaireTests
 
     <Fact>
     Public Sub MarshmallowAnswersMoveImpulseResist()
-        Assert.Equal(1, Click(form.Q1NB, Function() impulse_resist))
-        Assert.Equal(-1, Click(form.Q1B2, Function() impulse_resist))
+        ' Taking the one marshmallow now is the impulse; waiting for two resists it.
+        Assert.Equal(-1, Click(form.Q1NB, Function() impulse_resist))
+        Assert.Equal(1, Click(form.Q1B2, Function() impulse_resist))
     End Sub
 
     <Fact>
