@@ -92,6 +92,13 @@ namespace SmallTalker
             }
         }
 
+        // A token matches only a whole line of the list, so an empty or short token no longer
+        // matches inside longer words.
+        private bool inlist(string list, string word)
+        {
+            return Array.IndexOf(list.Split(new char[] { '\r', '\n' }, StringSplitOptions.RemoveEmptyEntries), word) >= 0;
+        }
+
         public string hapout()
         {
             string mine = textBox1.Text;
@@ -108,14 +115,12 @@ namespace SmallTalker
 
             foreach (string inx in sing)
             {
-                // Substring search on the whole file text: a token matches if it appears anywhere,
-                // even inside a longer word, and an empty token always matches. Only the file text
-                // is lowercased, so a token with capitals rarely matches.
-                if (sads.ToLower().Contains(inx))
+                // Only the file text is lowercased, so a token with capitals rarely matches.
+                if (inlist(sads.ToLower(), inx))
                 {
                     // A word found in both lists is kept; a word only in the sad list is replaced
                     // by the alert marker.
-                    if (happys.ToLower().Contains(inx))
+                    if (inlist(happys.ToLower(), inx))
                     {
                         ret += inx + " ";
                     }
@@ -148,9 +153,9 @@ namespace SmallTalker
             {
                 // Mirror of hapout: a word only in the happy list is replaced, a word in both is
                 // kept.
-                if (happys.ToLower().Contains(inx))
+                if (inlist(happys.ToLower(), inx))
                 {
-                    if (sads.ToLower().Contains(inx))
+                    if (inlist(sads.ToLower(), inx))
                     {
                         ret += inx + " ";
                     }
@@ -186,9 +191,9 @@ namespace SmallTalker
             {
                 // Words in either the happy or the sad list are kept only when the neutral list
                 // also has them.
-                if (happys.ToLower().Contains(askim) || sads.ToLower().Contains(askim))
+                if (inlist(happys.ToLower(), askim) || inlist(sads.ToLower(), askim))
                 {
-                    if (neutstuf.ToLower().Contains(askim))
+                    if (inlist(neutstuf.ToLower(), askim))
                     {
                         ret += askim + " ";
                     }
@@ -215,7 +220,7 @@ namespace SmallTalker
             string repet = repeat.ReadToEnd();
             // A whole sentence already in the stored sentences scores 1000000, so repeats outweigh
             // any word count. Example: a stored sentence of three sad words scores 1000003.
-            if (repet.ToLower().Contains(xy))
+            if (inlist(repet.ToLower(), xy))
             {
                 ret = 1000000;
             }
@@ -224,11 +229,10 @@ namespace SmallTalker
 
             StreamReader selse = new StreamReader("sadwords.txt", true);
             string key = selse.ReadToEnd();
-            // Each token found as a substring of the word list adds 1; repeated tokens count
-            // again.
+            // Each token found in the word list adds 1; repeated tokens count again.
             foreach (string ahh in ben)
             {
-                if (key.ToLower().Contains(ahh))
+                if (inlist(key.ToLower(), ahh))
                 {
                     ret++;
                 }
@@ -244,21 +248,21 @@ namespace SmallTalker
             string[] ben = huh.Split(' ');
             int ret = 0;
 
-            StreamReader selse = new StreamReader("happywords.txt");
             StreamReader repeat = new StreamReader("happysent.txt");
             string repet = repeat.ReadToEnd();
             // Unlike the sad check, the sentence file is not lowercased, so this match is
             // case-sensitive.
-            if (repet.Contains(xy))
+            if (inlist(repet, xy))
             {
                 ret = 1000000;
             }
 
             repeat.Close();
+            StreamReader selse = new StreamReader("happywords.txt");
             string key = selse.ReadToEnd();
             foreach (string ahh in ben)
             {
-                if (key.ToLower().Contains(ahh))
+                if (inlist(key.ToLower(), ahh))
                 {
                     ret++;
                 }
@@ -276,7 +280,7 @@ namespace SmallTalker
 
             StreamReader repeat = new StreamReader("neutsent.txt");
             string repet = repeat.ReadToEnd();
-            if (repet.Contains(xy))
+            if (inlist(repet, xy))
             {
                 ret = 1000000;
             }
@@ -288,7 +292,7 @@ namespace SmallTalker
             foreach (string ahh in ben)
             {
                 // No lowercasing on either side here, so matching is case-sensitive.
-                if (key.Contains(ahh))
+                if (inlist(key, ahh))
                 {
                     ret++;
                 }
@@ -301,7 +305,7 @@ namespace SmallTalker
         public void happyadder()
         {
             string wow = textBox1.Text;
-            string[] wows = wow.Split(' ');
+            string[] wows = wow.Split(new char[] { ' ' }, StringSplitOptions.RemoveEmptyEntries);
             // The whole sentence is appended first, so the next check of the same text gets the
             // 1000000 bonus.
             StreamWriter repeat = new StreamWriter("happysent.txt", true);
@@ -310,9 +314,9 @@ namespace SmallTalker
             foreach (string haha in wows)
             {
                 StreamReader ehe = new StreamReader("happywords.txt");
-                // A word is added only if it is not already a substring of the file; the file is
-                // read again for every word, so a duplicate within one input is written only once.
-                if (ehe.ReadToEnd().ToLower().Contains(haha))
+                // A word is added only if it is not already in the file; the file is read again for
+                // every word, so a duplicate within one input is written only once.
+                if (inlist(ehe.ReadToEnd().ToLower(), haha.ToLower()))
                 {
                     ehe.Close();
                 }
@@ -320,7 +324,7 @@ namespace SmallTalker
                 {
                     ehe.Close();
                     StreamWriter hehe = new StreamWriter("happywords.txt", true);
-                    // Stored lowercase so the lowercased substring check above finds it next time.
+                    // Stored lowercase so the lowercased check above finds it next time.
                     hehe.WriteLine(haha.ToLower());
                     hehe.Close();
                 }
@@ -330,14 +334,14 @@ namespace SmallTalker
         public void sadadder()
         {
             string wow = textBox1.Text;
-            string[] wows = wow.Split(' ');
+            string[] wows = wow.Split(new char[] { ' ' }, StringSplitOptions.RemoveEmptyEntries);
             StreamWriter repeat = new StreamWriter("sadsent.txt", true);
             repeat.WriteLine(textBox1.Text);
             repeat.Close();
             foreach (string haha in wows)
             {
                 StreamReader ehe = new StreamReader("sadwords.txt");
-                if (ehe.ReadToEnd().ToLower().Contains(haha))
+                if (inlist(ehe.ReadToEnd().ToLower(), haha.ToLower()))
                 {
                     ehe.Close();
                 }
@@ -354,14 +358,14 @@ namespace SmallTalker
         public void neutadder()
         {
             string wow = textBox1.Text;
-            string[] wows = wow.Split(' ');
+            string[] wows = wow.Split(new char[] { ' ' }, StringSplitOptions.RemoveEmptyEntries);
             StreamWriter repeat = new StreamWriter("neutsent.txt", true);
             repeat.WriteLine(textBox1.Text);
             repeat.Close();
             foreach (string haha in wows)
             {
                 StreamReader ehe = new StreamReader("neutralwords.txt");
-                if (ehe.ReadToEnd().ToLower().Contains(haha))
+                if (inlist(ehe.ReadToEnd().ToLower(), haha.ToLower()))
                 {
                     ehe.Close();
                 }
