@@ -1,6 +1,4 @@
 using System;
-using System.Linq;
-using Microsoft.FSharp.Core;
 
 namespace salnxt 
 {
@@ -8,23 +6,20 @@ namespace salnxt
     public static string typeofq(string x) {
         // Checks run in this order, so text holding both "what" and "how" yields "what"; plain
         // substring matches also catch words like "somewhat".
-        if ((x.Contains("what") || x.Contains("What"))) {
+        if (x.Contains("what") || x.Contains("What")) {
           return "what";
-        } else { string _ = x;
-        if ((x.Contains("who") || x.Contains("Who"))) {
+        } else if (x.Contains("who") || x.Contains("Who")) {
           return "who";
-        } else { string __ = x;
-        if (x.Contains("when") || x.Contains("When")) {
+        } else if (x.Contains("when") || x.Contains("When")) {
           return "when";
-        } else { string ___ = x;
-        if (x.Contains("where") || x.Contains("Where")) {
+        } else if (x.Contains("where") || x.Contains("Where")) {
           return "where";
-        } else { string ____ = x;
-        if (x.Contains("how") || x.Contains("How")) {
+        } else if (x.Contains("how") || x.Contains("How")) {
           return "how";
-        } else { string _____ = x;
-        // Unmatched text, including all-capital question words, comes back unchanged.
-        return _____; } } } } }
+        } else {
+          // Unmatched text, including all-capital question words, comes back unchanged.
+          return x;
+        }
     }
   }
 }
