@@ -3,7 +3,7 @@ Public Class Form1
     Private Sub Form1_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         ' The nine steps sum to +1-1-1+2-2-10+10+11-11 = -1, so any other final value means the
         ' arithmetic misbehaved.
-        Dim test As Integer = 00
+        Dim test As Integer = 0
 
         test = test + 1
 
@@ -47,20 +47,20 @@ Public Class Form1
     End Sub
 
     Private Sub Q2B1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Q2B1.Click
-        Angry = Angry - 1
+        angry = angry - 1
         MsgBox("Thank You, We Have Recorded That")
 
     End Sub
 
     Private Sub Q2B2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Q2B2.Click
-        Angry = Angry + 1
+        angry = angry + 1
         MsgBox("Thank You, We Have Recorded That")
 
     End Sub
 
     Private Sub Q2B3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Q2B3.Click
         ' The strongest reaction counts double.
-        Angry = Angry + 2
+        angry = angry + 2
         MsgBox("Thank You, We Have Recorded That")
 
     End Sub
