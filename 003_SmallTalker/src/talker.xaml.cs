@@ -212,8 +212,7 @@ namespace SmallTalker
 
         public int sadchecker(string xy)
         {
-            string huh = xy;
-            string[] ben = huh.Split(' ');
+            string[] ben = xy.Split(' ');
             int ret = 0;
 
             StreamReader repeat = new StreamReader("sadsent.txt");
@@ -244,8 +243,7 @@ namespace SmallTalker
 
         public int happychecker(string xy)
         {
-            string huh = xy;
-            string[] ben = huh.Split(' ');
+            string[] ben = xy.Split(' ');
             int ret = 0;
 
             StreamReader repeat = new StreamReader("happysent.txt");
@@ -273,8 +271,7 @@ namespace SmallTalker
 
         public int neutralchecker(string xy)
         {
-            string huh = xy;
-            string[] ben = huh.Split(' ');
+            string[] ben = xy.Split(' ');
             int ret = 0;
 
 
